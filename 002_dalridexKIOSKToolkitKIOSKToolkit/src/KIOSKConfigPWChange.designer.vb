@@ -1,0 +1,192 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class KIOSKConfigPWChange
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。  
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(KIOSKConfigPWChange))
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.opCancelButton = New System.Windows.Forms.Button()
+        Me.OKButton = New System.Windows.Forms.Button()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.NewPasswordRE = New System.Windows.Forms.TextBox()
+        Me.NewPassword = New System.Windows.Forms.TextBox()
+        Me.NowPassword = New System.Windows.Forms.TextBox()
+        Me.OSKNowPW = New System.Windows.Forms.Button()
+        Me.OSKNewPWRE = New System.Windows.Forms.Button()
+        Me.OSKNewPW = New System.Windows.Forms.Button()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 20.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.Location = New System.Drawing.Point(0, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(640, 35)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "KIOSKランチャーの設定"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'opCancelButton
+        '
+        Me.opCancelButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.opCancelButton.BackColor = System.Drawing.Color.Gainsboro
+        Me.opCancelButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.opCancelButton.Location = New System.Drawing.Point(378, 441)
+        Me.opCancelButton.Name = "opCancelButton"
+        Me.opCancelButton.Size = New System.Drawing.Size(250, 27)
+        Me.opCancelButton.TabIndex = 9
+        Me.opCancelButton.Text = "中止"
+        Me.opCancelButton.UseVisualStyleBackColor = True
+        '
+        'OKButton
+        '
+        Me.OKButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.OKButton.BackColor = System.Drawing.Color.Gainsboro
+        Me.OKButton.Location = New System.Drawing.Point(12, 441)
+        Me.OKButton.Name = "OKButton"
+        Me.OKButton.Size = New System.Drawing.Size(250, 27)
+        Me.OKButton.TabIndex = 8
+        Me.OKButton.Text = "確定"
+        Me.OKButton.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label2.Location = New System.Drawing.Point(12, 71)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(488, 128)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "KIOSK Luncherパスワードの変更を実施します。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "次の項目を入力後、確定ボタンを押してください。変更処理" & _
+    "が実施されます。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "現在のパ" & _
+    "スワード：" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "新しいパスワード：" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & _
+    Global.Microsoft.VisualBasic.ChrW(10) & "新しいパスワード（確認）："
+        '
+        'NewPasswordRE
+        '
+        Me.NewPasswordRE.Location = New System.Drawing.Point(197, 180)
+        Me.NewPasswordRE.Name = "NewPasswordRE"
+        Me.NewPasswordRE.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.NewPasswordRE.Size = New System.Drawing.Size(198, 19)
+        Me.NewPasswordRE.TabIndex = 6
+        '
+        'NewPassword
+        '
+        Me.NewPassword.Location = New System.Drawing.Point(197, 148)
+        Me.NewPassword.Name = "NewPassword"
+        Me.NewPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.NewPassword.Size = New System.Drawing.Size(198, 19)
+        Me.NewPassword.TabIndex = 4
+        '
+        'NowPassword
+        '
+        Me.NowPassword.Location = New System.Drawing.Point(197, 117)
+        Me.NowPassword.Name = "NowPassword"
+        Me.NowPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.NowPassword.Size = New System.Drawing.Size(198, 19)
+        Me.NowPassword.TabIndex = 2
+        '
+        'OSKNowPW
+        '
+        Me.OSKNowPW.BackColor = System.Drawing.Color.Gainsboro
+        Me.OSKNowPW.Location = New System.Drawing.Point(425, 115)
+        Me.OSKNowPW.Name = "OSKNowPW"
+        Me.OSKNowPW.Size = New System.Drawing.Size(75, 23)
+        Me.OSKNowPW.TabIndex = 3
+        Me.OSKNowPW.Text = "キーボード"
+        Me.OSKNowPW.UseVisualStyleBackColor = True
+        '
+        'OSKNewPWRE
+        '
+        Me.OSKNewPWRE.BackColor = System.Drawing.Color.Gainsboro
+        Me.OSKNewPWRE.Location = New System.Drawing.Point(425, 178)
+        Me.OSKNewPWRE.Name = "OSKNewPWRE"
+        Me.OSKNewPWRE.Size = New System.Drawing.Size(75, 23)
+        Me.OSKNewPWRE.TabIndex = 7
+        Me.OSKNewPWRE.Text = "キーボード"
+        Me.OSKNewPWRE.UseVisualStyleBackColor = True
+        '
+        'OSKNewPW
+        '
+        Me.OSKNewPW.BackColor = System.Drawing.Color.Gainsboro
+        Me.OSKNewPW.Location = New System.Drawing.Point(425, 146)
+        Me.OSKNewPW.Name = "OSKNewPW"
+        Me.OSKNewPW.Size = New System.Drawing.Size(75, 23)
+        Me.OSKNewPW.TabIndex = 5
+        Me.OSKNewPW.Text = "キーボード"
+        Me.OSKNewPW.UseVisualStyleBackColor = True
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("MS UI Gothic", 15.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label3.Location = New System.Drawing.Point(12, 35)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(126, 20)
+        Me.Label3.TabIndex = 10
+        Me.Label3.Text = "パスワード設定"
+        '
+        'KIOSKConfigPWChange
+        '
+        Me.AcceptButton = Me.OKButton
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(640, 480)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.OSKNewPW)
+        Me.Controls.Add(Me.OSKNewPWRE)
+        Me.Controls.Add(Me.OSKNowPW)
+        Me.Controls.Add(Me.NowPassword)
+        Me.Controls.Add(Me.NewPassword)
+        Me.Controls.Add(Me.NewPasswordRE)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.opCancelButton)
+        Me.Controls.Add(Me.OKButton)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "KIOSKConfigPWChange"
+        Me.Text = "パスワード設定"
+        Me.TopMost = True
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As Label
+    Friend WithEvents opCancelButton As Button
+    Friend WithEvents OKButton As Button
+    Friend WithEvents Label2 As Label
+    Friend WithEvents NewPasswordRE As TextBox
+    Friend WithEvents NewPassword As TextBox
+    Friend WithEvents NowPassword As TextBox
+    Friend WithEvents OSKNowPW As Button
+    Friend WithEvents OSKNewPWRE As Button
+    Friend WithEvents OSKNewPW As Button
+    Friend WithEvents Label3 As Label
+End Class
