@@ -39,34 +39,37 @@ Public Class KIOSKConfig
         Me.ShowDialog()
     End Sub
 
-    Private Sub AutorunButton_Click(sender As Object, e As EventArgs) Handles AutorunButton.Click
-        Dim f As New KIOSKConfigAutorun
+    ''' <summary>
+    ''' 設定画面をモーダルで開く。画面は Dispose で閉じるため FormClosed が起きず、
+    ''' Mono ではモーダル表示中に無効にされたメニューがそのまま残るので有効に戻す。
+    ''' </summary>
+    Private Sub showscreen(f As Form)
         f.ShowDialog(Me)
+        Me.Enabled = True
+    End Sub
+
+    Private Sub AutorunButton_Click(sender As Object, e As EventArgs) Handles AutorunButton.Click
+        showscreen(New KIOSKConfigAutorun)
     End Sub
 
     Private Sub ProcessWDButton_Click(sender As Object, e As EventArgs) Handles ProcessWDButton.Click
-        Dim f As New KIOSKConfigProcessWD
-        f.ShowDialog(Me)
+        showscreen(New KIOSKConfigProcessWD)
     End Sub
 
     Private Sub RestrictButton_Click(sender As Object, e As EventArgs) Handles RestrictButton.Click
-        Dim f As New KIOSKConfigRestrict
-        f.ShowDialog(Me)
+        showscreen(New KIOSKConfigRestrict)
     End Sub
 
     Private Sub AdvanceButton_Click(sender As Object, e As EventArgs) Handles AdvanceButton.Click
-        Dim f As New KIOSKConfigAdvance
-        f.ShowDialog(Me)
+        showscreen(New KIOSKConfigAdvance)
     End Sub
 
     Private Sub PWChangeButton_Click(sender As Object, e As EventArgs) Handles PWChangeButton.Click
-        Dim f As New KIOSKConfigPWChange
-        f.ShowDialog(Me)
+        showscreen(New KIOSKConfigPWChange)
     End Sub
 
     Private Sub VerInfoButton_Click(sender As Object, e As EventArgs) Handles VerInfoButton.Click
-        Dim f As New KIOSKConfigToolkitVerInfo
-        f.ShowDialog(Me)
+        showscreen(New KIOSKConfigToolkitVerInfo)
     End Sub
 
     Private Sub BackApplication_Click(sender As Object, e As EventArgs) Handles BackApplication.Click

@@ -37,6 +37,6 @@ Friend Class KIOSKConfigToolkitVerInfo
     Private Sub ToolkitVerInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim t As New version
         VLABEL.Text = t.productname & vbCrLf & vbCrLf & t.publish & vbCrLf & vbCrLf & _
-            t.modulever & vbCrLf & vbCrLf & t.modulever
+            t.lunchver & vbCrLf & vbCrLf & t.modulever
     End Sub
 End Class
