@@ -150,6 +150,7 @@ Friend Class Starter
                                             End Sub))
                 Thread.Sleep(1500)
                 toolkit.ShutdownAP()
+                Exit Sub
             End If
         End If
         If CInt(regkey.GetValue("AProcessWD", 0)) <> 0 Then

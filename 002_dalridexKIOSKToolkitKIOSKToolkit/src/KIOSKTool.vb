@@ -219,7 +219,7 @@ Public Class KIOSKTool
                 HookStart()
             Catch ex As Exception
             End Try
-            If Thread1.IsAlive = True Then
+            If Thread1.ThreadState <> ThreadState.Unstarted Then
                 ts1 = True
             Else
                 killtmgr()
