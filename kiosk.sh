@@ -17,7 +17,7 @@ if [ -n "$missing" ]; then
 fi
 export MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
 export LD_LIBRARY_PATH="$PWD/stubs/bin${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
-dotnet build KIOSKToolkit.slnx -nologo -v q -clp:ErrorsOnly
+build=$(dotnet build KIOSKToolkit.slnx -nologo -v q 2>&1) || { echo "$build"; exit 1; }
 x() {
     if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1024x768x24" "$@"; fi
 }
