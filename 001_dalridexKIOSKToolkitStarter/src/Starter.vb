@@ -202,6 +202,8 @@ Friend Class Starter
                 Dim kfc As New KIOSKConfig
                 kfc.ShowDialog(Me)
             End If
+            ' The dialogs end by Dispose, so under Mono the window stays disabled unless enabled again.
+            Me.Enabled = True
             timer.Start()
             count = 0
         End If
