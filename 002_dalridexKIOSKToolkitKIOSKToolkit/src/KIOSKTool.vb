@@ -284,7 +284,12 @@ Public Class KIOSKTool
                 c.TabControl1.TabPages.Remove(c.TabString)
             Case Else
         End Select
+        Dim disabled As Form() = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Enabled).ToArray()
         c.ShowDialog()
+        ' OK and cancel only hide the keyboard, so under Mono the forms that ShowDialog disabled stay disabled.
+        For Each f As Form In disabled
+            f.Enabled = True
+        Next
         If c.cancel = True Then
             Return text
         Else
