@@ -50,6 +50,7 @@ Friend Class Screens
     End Sub
 
     Public Function Run(Of T)(action As Func(Of T)) As T
+        seen.UnionWith(Application.OpenForms.Cast(Of Form)())
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, AddressOf Answer
         timer.Start()
