@@ -12,10 +12,15 @@ Friend Module Settings
     Public Const Password As String = "kiosk-pass"
     Public Const KeyPath As String = "SOFTWARE\Dalridex\KIOSK-Toolkit"
 
-    ''' <summary>Writes every value with its setup default, then the Name=Value pairs given.</summary>
+    ''' <summary>
+    ''' Writes every value with its setup default, then the Name=Value pairs given. The key itself stays,
+    ''' so that the launcher's KIOSKTool, made once a process, keeps reading it.
+    ''' </summary>
     Friend Sub Reset(ParamArray values() As String)
-        Registry.CurrentUser.DeleteSubKeyTree(KeyPath, False)
         Dim reg As RegistryKey = Registry.CurrentUser.CreateSubKey(KeyPath)
+        For Each name As String In reg.GetValueNames()
+            reg.DeleteValue(name)
+        Next
         For Each pair As String In {"Lunch=1", "AProcessWD=1", "SProcessWD=0", "RSHIDESECC=0", "RSNEEDPWOP1=1",
                                     "RSNEEDPWOP2=1", "Shell=", "Application=", "Applicationarg="}.Concat(values)
             Dim parts As String() = pair.Split({"="c}, 2)

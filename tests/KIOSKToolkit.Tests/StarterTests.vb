@@ -69,5 +69,6 @@ Public Class StarterTests
         Assert.Equal("エラー！初期設定が実施されていません！！", s.StatusLabel.Text)
         s.Dispose()
         Settings.Reset()
+        TKStarter.toolkit = New KIOSKTool()
     End Sub
 End Class
