@@ -8,7 +8,7 @@
 set -e
 cd "$(dirname "$0")"
 missing=
-for p in mono-complete xvfb xauth libgdiplus fonts-ipafont-gothic gcc pkg-config; do
+for p in mono-complete xvfb xauth libgdiplus fonts-ipafont-gothic gcc pkg-config xdotool; do
     dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
 done
 if [ -n "$missing" ]; then
