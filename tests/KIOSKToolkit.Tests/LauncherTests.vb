@@ -61,6 +61,7 @@ Friend Class Launcher
         Run("pkill", "-KILL -f dalridexKIOSKToolkitStarter.exe")
         Run("pkill", "-KILL -f " & Folder)
         Screens.WaitFor(Function() Running().Length = 0, 5)
+        Directory.Delete(Folder, True)
     End Sub
 End Class
 
