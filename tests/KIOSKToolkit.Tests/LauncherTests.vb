@@ -152,8 +152,10 @@ Public Class LauncherTests
                                             Return dialog <> ""
                                         End Function, 25))
             Assert.False(l.Process.HasExited)
-            Launcher.Run("xdotool", "windowfocus --sync " & dialog.Split(CChar(vbLf))(0) & " key Return")
-            Assert.True(l.Process.WaitForExit(10000))
+            Assert.True(Screens.WaitFor(Function()
+                                            Launcher.Run("xdotool", "windowfocus --sync " & dialog.Split(CChar(vbLf))(0) & " key Return")
+                                            Return l.Process.WaitForExit(2000)
+                                        End Function, 15))
             Assert.True(Screens.WaitFor(Function() Launcher.Running().Length = 1, 10))
         End Using
     End Sub
