@@ -133,29 +133,18 @@ Public Class ToolTests
     End Sub
 
     <Theory>
-    <InlineData(0, True)>
-    <InlineData(1, False)>
-    Public Sub MenuFromTheApplicationHidesAdvancedSettingsByRSHIDESECC(hide As Integer, advanceShown As Boolean)
-        Settings.Reset("RSNEEDPWOP1=0", "RSHIDESECC=" & hide)
+    <InlineData(True, 0, True)>
+    <InlineData(True, 1, False)>
+    <InlineData(False, 1, True)>
+    Public Sub MenuHidesAdvancedSettingsByRSHIDESECCOnlyFromTheApplication(fromApp As Boolean, hide As Integer, advanceShown As Boolean)
+        Settings.Reset("RSNEEDPWOP1=0", "RSNEEDPWOP2=0", "RSHIDESECC=" & hide)
         Dim visible As Boolean
         Dim ui As New Screens(Sub(f)
                                   visible = CType(f, KIOSKConfig).AdvanceButton.Visible
                                   CType(f, KIOSKConfig).BackApplication.PerformClick()
                               End Sub)
-        ui.Run(Function() New KIOSKTool().showconfig(True))
+        ui.Run(Function() New KIOSKTool().showconfig(fromApp))
         Assert.Equal(advanceShown, visible)
-    End Sub
-
-    <Fact>
-    Public Sub DesktopMenuShowsAdvancedSettingsWhateverRSHIDESECC()
-        Settings.Reset("RSNEEDPWOP2=0", "RSHIDESECC=1")
-        Dim visible As Boolean
-        Dim ui As New Screens(Sub(f)
-                                  visible = CType(f, KIOSKConfig).AdvanceButton.Visible
-                                  CType(f, KIOSKConfig).BackApplication.PerformClick()
-                              End Sub)
-        ui.Run(Function() New KIOSKTool().showconfig(False))
-        Assert.True(visible)
     End Sub
 
     <Fact>
