@@ -202,7 +202,7 @@ Friend Class Starter
                 Dim kfc As New KIOSKConfig
                 kfc.ShowDialog(Me)
             End If
-            ' The dialogs end by Dispose, so under Mono the window stays disabled unless enabled again.
+            ' The dialogs end by Hide or Dispose, so under Mono this window stays disabled unless enabled again.
             Me.Enabled = True
             timer.Start()
             count = 0

@@ -82,6 +82,7 @@ Public Class LauncherTests
     Public Sub BootsIntoWindowsModeThroughTheShell()
         Using l As New Launcher("", "Lunch=0")
             Assert.True(l.Process.WaitForExit(25000))
+            Assert.Equal(0, l.Process.ExitCode)
             Assert.Equal({"shell"}, l.WaitForLines(1))
         End Using
     End Sub
