@@ -18,6 +18,7 @@ Public Class User32
     End Structure
 
     Private Shared ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "user32-stub-" & Environment.UserName)
+    Private Shared ReadOnly portfile As String = Path.Combine(folder, Process.GetCurrentProcess().Id & ".port")
     Private Shared ReadOnly remote As New Dictionary(Of IntPtr, Integer)
     Private Shared ReadOnly wndproc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
 
@@ -25,7 +26,6 @@ Public Class User32
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Directory.CreateDirectory(folder)
-        Dim portfile As String = Path.Combine(folder, Process.GetCurrentProcess().Id & ".port")
         File.WriteAllText(portfile, CType(listener.LocalEndpoint, IPEndPoint).Port.ToString())
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() File.Delete(portfile)
         Dim server As New Thread(Sub() Serve(listener))
@@ -36,17 +36,16 @@ Public Class User32
     Public Shared Function FindWindow(className As String, windowName As String) As IntPtr
         Dim hWnd As IntPtr = LocalWindow(windowName)
         If hWnd <> IntPtr.Zero Then Return hWnd
-        Dim own As String = Process.GetCurrentProcess().Id & ".port"
-        For Each portfile As String In Directory.GetFiles(folder, "*.port")
-            If Path.GetFileName(portfile) = own Then Continue For
-            Dim port As Integer = CInt(File.ReadAllText(portfile))
+        For Each other As String In Directory.GetFiles(folder, "*.port")
+            If other = portfile Then Continue For
+            Dim port As Integer = CInt(File.ReadAllText(other))
             Try
                 hWnd = Ask(port, Sub(w)
                                      w.Write("FIND")
                                      w.Write(windowName)
                                  End Sub)
             Catch ex As SocketException
-                File.Delete(portfile) ' its process has ended
+                File.Delete(other) ' its process has ended
                 Continue For
             End Try
             If hWnd <> IntPtr.Zero Then
