@@ -183,6 +183,11 @@ Public Class KIOSKTool
         While True
             If ts2 = True Then
                 Me.approcess.EnableRaisingEvents = True
+                ' Mono can drop the Exited of an app that ended while ts2 was False; reading HasExited raises it.
+                Try
+                    Dim exited As Boolean = Me.approcess.HasExited
+                Catch
+                End Try
             Else
                 Me.approcess.EnableRaisingEvents = False
             End If
