@@ -182,12 +182,16 @@ Public Class KIOSKTool
         End Try
         While True
             If ts2 = True Then
+                ' Mono can drop the Exited of an app that ended while ts2 was False; reading HasExited once
+                ' Exited is enabled again raises it. Only then, as p_Exited runs on the thread that reads.
+                Dim resumed As Boolean = Not Me.approcess.EnableRaisingEvents
                 Me.approcess.EnableRaisingEvents = True
-                ' Mono can drop the Exited of an app that ended while ts2 was False; reading HasExited raises it.
-                Try
-                    Dim exited As Boolean = Me.approcess.HasExited
-                Catch
-                End Try
+                If resumed Then
+                    Try
+                        Dim exited As Boolean = Me.approcess.HasExited
+                    Catch
+                    End Try
+                End If
             Else
                 Me.approcess.EnableRaisingEvents = False
             End If
