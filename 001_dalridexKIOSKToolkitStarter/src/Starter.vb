@@ -197,6 +197,7 @@ Friend Class Starter
     ''' </summary>
     Private Sub checkcnt()
         If count >= 5 Then
+            Dim counting As Boolean = timer.Enabled
             timer.Stop()
             If pwauth() Then
                 Dim kfc As New KIOSKConfig
@@ -204,7 +205,8 @@ Friend Class Starter
             End If
             ' The dialogs end by Hide or Dispose, so under Mono this window stays disabled unless enabled again.
             Me.Enabled = True
-            timer.Start()
+            ' Only a countdown still running resumes; once it has ended, the next tick would start up again.
+            If counting Then timer.Start()
             count = 0
         End If
     End Sub
@@ -243,9 +245,10 @@ Friend Module TKStarter
     ''' </summary>
     ''' <returns>boolean</returns>
     Friend Function pwauth()
-        Dim sta As New KIOSKPWAuth
-        sta.ShowDialog()
-        Return sta.result
+        Using sta As New KIOSKPWAuth
+            sta.ShowDialog()
+            Return sta.result
+        End Using
     End Function
 End Module
 

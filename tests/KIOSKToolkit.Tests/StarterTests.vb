@@ -24,7 +24,7 @@ Public Class StarterTests
 
     <Fact>
     Public Sub FiveClicksOnTheCornerPauseTheCountdownAndOpenTheMenu()
-        Settings.Reset()
+        Settings.Reset("AProcessWD=0", "Application=/bin/true")
         Dim s As New Starter
         s.Show()
         Dim click As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic)
@@ -56,7 +56,25 @@ Public Class StarterTests
         Assert.Equal(status, paused(0))
         Assert.Equal(paused(0), paused(1))
         Assert.True(Screens.WaitFor(Function() s.StatusLabel.Text <> status, 3))
-        CType(GetType(Starter).GetField("timer", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(s), Timer).Stop()
+        ' Once the startup has run, the menu opens and closes without starting it again.
+        Assert.True(Screens.WaitFor(Function() s.StatusLabel.Text = "係員をお呼びください", 15))
+        Dim changes As New List(Of String)
+        AddHandler s.StatusLabel.TextChanged, Sub() changes.Add(s.StatusLabel.Text)
+        ui = New Screens(Sub(f)
+                             CType(f, KIOSKPWAuth).NowPassword.Text = Settings.Password
+                             CType(f, KIOSKPWAuth).OKButton.PerformClick()
+                         End Sub,
+                         Sub(f) CType(f, KIOSKConfig).BackApplication.PerformClick())
+        ui.Run(Sub()
+                   For i As Integer = 1 To 5
+                       click.Invoke(s.Panel1, {EventArgs.Empty})
+                   Next
+               End Sub)
+        Assert.Empty(ui.Messages)
+        Screens.WaitFor(Function() changes.Count > 0, 3)
+        Assert.Empty(changes)
+        TKStarter.toolkit.res0ap()
+        TKStarter.toolkit = New KIOSKTool()
         s.Dispose()
     End Sub
 
