@@ -117,8 +117,10 @@ Public Class KIOSKTool
                     kill.Start()
                 Catch
                 End Try
+                kill.Dispose()
             Catch
             End Try
+            dm.Dispose()
         Next
     End Sub
     ''' <summary>
@@ -131,6 +133,7 @@ Public Class KIOSKTool
                 p.Kill()
             Catch ex As Exception
             End Try
+            p.Dispose()
         Next
     End Sub
     ''' <summary>
@@ -205,9 +208,10 @@ Public Class KIOSKTool
         Me.approcess.Start()
     End Sub
     Friend Function pwauth()
-        Dim c As New KIOSKConfigPWAuth
-        c.ShowDialog()
-        Return c.result
+        Using c As New KIOSKConfigPWAuth
+            c.ShowDialog()
+            Return c.result
+        End Using
     End Function
     Private Function getvalue(keyname As String)
         Try
@@ -235,7 +239,7 @@ Public Class KIOSKTool
                 killshell()
                 Thread1.Start()
             End If
-            If Thread2.IsAlive = True Then
+            If Thread2.ThreadState <> ThreadState.Unstarted Then
                 ts2 = True
             Else
                 Thread2.Start()
@@ -414,7 +418,7 @@ Public Class KIOSKTool
     End Function
     ''' <summary>
     ''' An empty Shell value means explorer. Any other command runs through cmd /c, and that cmd
-    ''' process is killed after one second.
+    ''' process is killed after one second if it is still running.
     ''' </summary>
     Public Sub startshell()
         Dim _shell As Object = getvalue("Shell")
@@ -437,7 +441,10 @@ Public Class KIOSKTool
         End Try
         System.Threading.Thread.Sleep(1000)
         If _shell.indexof("explorer.exe") = -1 Then
-            t.Kill()
+            Try
+                t.Kill()
+            Catch
+            End Try
         End If
     End Sub
 End Class

@@ -78,12 +78,15 @@ Public Class LauncherTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub BootsIntoWindowsModeThroughTheShell()
-        Using l As New Launcher("", "Lunch=0")
+    <Theory>
+    <InlineData("")>
+    <InlineData("Shell=/bin/true")>
+    Public Sub BootsIntoWindowsModeThroughTheShell(shell As String)
+        ' /bin/true has ended before the launcher kills its cmd.
+        Using l As New Launcher("", "Lunch=0", shell)
             Assert.True(l.Process.WaitForExit(25000))
             Assert.Equal(0, l.Process.ExitCode)
-            Assert.Equal({"shell"}, l.WaitForLines(1))
+            If shell = "" Then Assert.Equal({"shell"}, l.WaitForLines(1))
         End Using
     End Sub
 

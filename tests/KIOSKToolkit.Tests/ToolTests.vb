@@ -159,4 +159,14 @@ Public Class ToolTests
         Dim t As New KIOSKTool
         Assert.Equal({False, False, False, False}, {t.SetKIOSKmode(True), t.SetKIOSKmode(False), t.ShutdownAP(), t.restartAP()})
     End Sub
+
+    <Fact>
+    Public Sub KioskModeOnAfterTheWatchdogsEndedOnlySwitchesThemOn()
+        Settings.Reset("AProcessWD=0", "Application=/bin/true")
+        Dim t As New KIOSKTool
+        t.kioskmode(True)
+        Threading.Thread.Sleep(1000)
+        t.res0ap()
+        t.kioskmode(True)
+    End Sub
 End Class
