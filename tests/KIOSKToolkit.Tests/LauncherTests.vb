@@ -65,7 +65,7 @@ Friend Class Launcher
     End Sub
 End Class
 
-''' <summary>Booting the launcher and the commands it takes from the kiosk application (S1-S3, S7-S9, L2).</summary>
+''' <summary>Booting the launcher and the commands it takes from the kiosk application.</summary>
 Public Class LauncherTests
     Private ReadOnly tool As New KIOSKTool
 

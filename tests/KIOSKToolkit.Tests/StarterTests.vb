@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Imports dalridex.KIOSKToolkit.KIOSKToolkit
 Imports dalridex.KIOSKToolkit.Starter
 
-''' <summary>The launcher window in this process: the desktop shortcut, the admin entry and no setup (S4-S6).</summary>
+''' <summary>The launcher window in this process: the desktop shortcut, the admin entry and no setup.</summary>
 Public Class StarterTests
     <Fact>
     Public Sub DesktopShortcutAsksThePasswordThenOpensTheMenu()
