@@ -80,7 +80,7 @@ Friend Class KIOSKConfigAdvance
     ''' <summary>
     ''' 設定読み込みと初期化処理
     ''' </summary>
-    Private Sub KIOSKConfigAutorun_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub KIOSKConfigAdvance_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'ファイル選択ダイアログの初期設定
         fd.Filter = "アプリケーション|*.exe;*.bat;*.com;*.vbs"
         fd.RestoreDirectory = True

@@ -70,7 +70,7 @@ Friend Class KIOSKConfigProcessWD
         End Try
     End Sub
 
-    Private Sub KIOSKConfigAutorun_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub KIOSKConfigProcessWD_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' A missing value reads as 0, and any value other than 1 selects the "off" option.
         If CInt(reg.GetValue("AProcessWD", 0)) = 1 Then
             KIOSKWDTrue.Checked = True

@@ -77,7 +77,7 @@ Friend Class KIOSKConfigRestrict
         End Try
     End Sub
 
-    Private Sub KIOSKConfigAutorun_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub KIOSKConfigRestrict_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' A missing value reads as 0, and anything other than 1 shows Off.
         If CInt(reg.GetValue("RSHIDESECC", 0)) = 1 Then
             HideExpartTrue.Checked = True

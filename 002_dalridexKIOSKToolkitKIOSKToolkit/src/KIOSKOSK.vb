@@ -106,7 +106,7 @@ Partial Class KIOSKOSK
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Backspace.Click
+    Private Sub Backspace_Click(sender As Object, e As EventArgs) Handles Backspace.Click
 
         ' On empty text, Remove(-1, 1) would throw.
         If InputText.Text <> "" Then
