@@ -49,7 +49,7 @@ Friend Class Starter
     ''' </summary>
     Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.SizeChanged
         If Me.WindowState = FormWindowState.Minimized OrElse _
-    Me.WindowState = 0 Then Me.WindowState = FormWindowState.Maximized
+    Me.WindowState = FormWindowState.Normal Then Me.WindowState = FormWindowState.Maximized
         TKStarter.toolkit.fitsize(Me)
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams

@@ -7,9 +7,9 @@ Friend Class KIOSKConfigAdvance
     Public originalSize As Size
 
     Private Sub Form1_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
-        ' WindowState 0 is Normal, so both minimizing and restoring are turned back into Maximized
-        ' and the screen always stays full size.
-        If Me.WindowState = FormWindowState.Minimized OrElse Me.WindowState = 0 Then
+        ' Both minimizing and restoring are turned back into Maximized, so the screen always stays
+        ' full size.
+        If Me.WindowState = FormWindowState.Minimized OrElse Me.WindowState = FormWindowState.Normal Then
             Me.WindowState = FormWindowState.Maximized
         End If
         Dim t As New KIOSKTool

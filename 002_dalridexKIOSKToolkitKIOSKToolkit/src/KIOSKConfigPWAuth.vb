@@ -5,7 +5,7 @@ Class KIOSKConfigPWAuth
     Friend result As Boolean
 
     Private Sub Form1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
-        If Me.WindowState = FormWindowState.Minimized OrElse Me.WindowState = 0 Then
+        If Me.WindowState = FormWindowState.Minimized OrElse Me.WindowState = FormWindowState.Normal Then
             Me.WindowState = FormWindowState.Maximized
         End If
         Dim t As New KIOSKTool
