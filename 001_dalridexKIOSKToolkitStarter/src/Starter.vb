@@ -79,17 +79,17 @@ Friend Class Starter
         Application.EnableVisualStyles()
         Dim strt = New Starter()
         If args.Length = 0 Then
-            Application.Run(CType(strt, Form))
+            Application.Run(strt)
         Else
             Select Case args(0)
                 Case "/d"
                     strt.sl = 1
-                    Application.Run(CType(strt, Form))
+                    Application.Run(strt)
                 Case "/c"
                     toolkit.showconfig(False)
                     Application.Exit()
                 Case Else
-                    Application.Run(CType(strt, Form))
+                    Application.Run(strt)
             End Select
         End If
 

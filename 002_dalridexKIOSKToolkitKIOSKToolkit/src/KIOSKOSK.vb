@@ -54,7 +54,7 @@ Partial Class KIOSKOSK
         For Each ct As Control In cts
             If TypeOf ct Is Button Then
                 Dim out As String
-                out = ct.Name.ToString
+                out = ct.Name
                 ' The prefixes never overlap at index 0, so each key gets one handler. Its caption
                 ' comes from its name, e.g. "KeyA" gives "A" and "nKey5" gives "5".
                 If out.IndexOf("Key") = 0 Then

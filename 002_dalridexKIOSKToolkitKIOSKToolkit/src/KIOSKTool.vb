@@ -87,9 +87,9 @@ Public Class KIOSKTool
         Try
             Marshal.StructureToPtr(myData, p, True)
             Dim cds As New COPYDATASTRUCT
-            cds.cbData = CInt(size)
+            cds.cbData = size
             cds.lpData = p
-            NativeMethod.SendMessage(hWnd, WM_COPYDATA, CType(0, IntPtr), cds)
+            NativeMethod.SendMessage(hWnd, WM_COPYDATA, IntPtr.Zero, cds)
             ' This reads the error from SendMessage only because that import sets
             ' SetLastError:=True.
             If Marshal.GetLastWin32Error() <> 0 Then
