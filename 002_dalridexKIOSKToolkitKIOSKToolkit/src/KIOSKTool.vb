@@ -66,7 +66,7 @@ Public Class KIOSKTool
     ''' Returns False when the launcher window is missing or the send sets a Win32 error. When i is
     ''' 0 the number sent is 0; otherwise it is i.
     ''' </summary>
-    Private Function FomSendMessage(str As String, i As Integer, Optional h As Object = Nothing)
+    Private Function FormSendMessage(str As String, i As Integer, Optional h As Object = Nothing)
         Dim NativeNumber As Integer
         ' This must match the launcher's caption exactly, including the trailing full-width and
         ' ASCII spaces.
@@ -267,17 +267,17 @@ Public Class KIOSKTool
     End Sub
     Public Function SetKIOSKmode(mode As Boolean)
         If mode = True Then
-            Return FomSendMessage("KIOSKMD", 1, Nothing)
+            Return FormSendMessage("KIOSKMD", 1, Nothing)
         Else
-            Return FomSendMessage("KIOSKMD", 0, Nothing)
+            Return FormSendMessage("KIOSKMD", 0, Nothing)
         End If
     End Function
     Public Function ShutdownAP()
-        Return FomSendMessage("SHUTDOWNAP", 1, Nothing)
+        Return FormSendMessage("SHUTDOWNAP", 1, Nothing)
     End Function
     Public Function restartAP()
 
-        Return FomSendMessage("RESTARTAP", 1, Nothing)
+        Return FormSendMessage("RESTARTAP", 1, Nothing)
     End Function
     ''' <summary>
     ''' mode 2 removes the integer tab, mode 3 removes the string tab, and any other value keeps
