@@ -36,14 +36,13 @@ Class KIOSKConfigPWAuth
     End Sub
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        Dim result As Object
-        result = t.getmd5(NowPassword.Text)
+        Dim UNMD5 = t.getmd5(NowPassword.Text)
         If NowPassword.Text = Nothing Then
             MessageBox.Show("パスワードを入力してください", "認証", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         Try
-            If Not (reg.GetValue("KEY", "ERR") = result) Then
+            If Not (reg.GetValue("KEY", "ERR") = UNMD5) Then
                 MessageBox.Show("パスワードが違います", "認証", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.result = False
             Else
